@@ -11,7 +11,7 @@ Public Class Set_Preference
         Me.Splash_Flag.Checked = My.Settings.Splash
         Me.Outlook_Flag.Checked = My.Settings.Outlook_Flag
         Me.AutoSend.Checked = My.Settings.AutoSend
-        If My.Settings.Access_key <> "None" Then Me.Remember_Cipher.Checked = True Else Me.Remember_Cipher.Checked = False
+        If My.Settings.C_key <> "None" Then Me.Remember_Cipher.Checked = True Else Me.Remember_Cipher.Checked = False
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
