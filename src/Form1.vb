@@ -66,7 +66,7 @@ Public Class Form1
     ' Blowfish over the text's UTF-8 bytes, zero-filled to whole 8-byte blocks, as upper-case hex digits
     Public Shared Function encrypt_string(ByVal text As String, ByVal key As String) As String
         Dim data As Byte() = System.Text.Encoding.UTF8.GetBytes(text)
-        ReDim Preserve data((data.Length + 7) \ 8 * 8 - 1)
+        Array.Resize(data, ((data.Length + 7) \ 8) * 8)
         blowfish(data, key, True)
         Return BitConverter.ToString(data).Replace("-", "")
     End Function
