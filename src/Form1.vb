@@ -3,12 +3,14 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The title is the key of the stored password, the remembered Private Key and the Public Key
         If My.Settings.Splash = False Then
-            Dim splash As New SplashScreen1
-            splash.Label2.Text = Me.Text
-            splash.proc_name = Me.Text
-            splash.ShowDialog()
-            ' Closing the password window any other way than with the right password ends the program
-            If Decrypt_string(My.Settings.Access_key, Me.Text) <> splash.Pwd_Entry.Text Then End
+            ' A window shown modally is not disposed when it closes: Using does it
+            Using splash As New SplashScreen1
+                splash.Label2.Text = Me.Text
+                splash.proc_name = Me.Text
+                splash.ShowDialog()
+                ' Closing the password window any other way than with the right password ends the program
+                If Decrypt_string(My.Settings.Access_key, Me.Text) <> splash.Pwd_Entry.Text Then End
+            End Using
         End If
         If My.Settings.First_Run Then
             Preferences_Click(sender, e)
@@ -18,23 +20,25 @@ Public Class Form1
     End Sub
 
     Private Sub Preferences_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Preferences.Click
-        Dim prefs As New Set_Preference
-        prefs.Text = Me.Text
-        prefs.ShowDialog()
+        Using prefs As New Set_Preference
+            prefs.Text = Me.Text
+            prefs.ShowDialog()
+        End Using
     End Sub
 
     Private Sub Encrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Encrypt.Click
-        Dim keys As New Form2
         Dim item As String
-        ' Only Form2's OK with a key chosen clears this; any other way out counts as cancelled
-        keys.WasCancelled.Checked = True
-        keys.ShowDialog()
-        If keys.WasCancelled.Checked Then Exit Sub
-        If keys.Pub_Keys.CheckedItems.Count > 0 Then
-            item = keys.Pub_Keys.CheckedItems(0)
-        Else
-            item = keys.E_Mail_Adrs.Text & " : " & keys.E_Pubkey.Text
-        End If
+        Using keys As New Form2
+            ' Only Form2's OK with a key chosen clears this; any other way out counts as cancelled
+            keys.WasCancelled.Checked = True
+            keys.ShowDialog()
+            If keys.WasCancelled.Checked Then Exit Sub
+            If keys.Pub_Keys.CheckedItems.Count > 0 Then
+                item = keys.Pub_Keys.CheckedItems(0)
+            Else
+                item = keys.E_Mail_Adrs.Text & " : " & keys.E_Pubkey.Text
+            End If
+        End Using
         Message.Text = encrypt_string(Message.Text, parse_Pubkey(item, False))
         Email_Builder(parse_Email_Adrs(item), "Encrypted message", Message.Text, "")
     End Sub
