@@ -17,13 +17,18 @@ Public Class SharedMemberTests
         Assert.Equal("", Form1.Decrypt_string("", "0123456789ABCDEF"))
     End Sub
 
+    ' Preferences shown with the private key typed in and left, as a user does
+    Private Shared Function Preferences(ByVal private_key As String) As Set_Preference
+        Preferences = New Set_Preference
+        Preferences.Text = Title
+        Preferences.Show()
+        Preferences.Priv_Key.Focus()
+        Preferences.Priv_Key.Text = private_key
+        Preferences.PKF_Location.Focus()
+    End Function
+
     Friend Shared Function PublicKey(ByVal private_key As String) As String
-        Dim prefs As New Set_Preference
-        prefs.Text = Title
-        prefs.Show()
-        prefs.Priv_Key.Focus()
-        prefs.Priv_Key.Text = private_key
-        prefs.PKF_Location.Focus()
+        Dim prefs As Set_Preference = Preferences(private_key)
         PublicKey = Trim(prefs.Pub_Key.Text)
         prefs.Close()
     End Function
@@ -91,16 +96,12 @@ Public Class SharedMemberTests
         If Directory.Exists(outbox) Then Directory.Delete(outbox, True)
         TextEncryptionTool.My.Settings.Outlook_Flag = True
         TextEncryptionTool.My.Settings.AutoSend = True
-        Dim prefs As New Set_Preference
-        prefs.Text = Title
-        prefs.Show()
-        prefs.Priv_Key.Focus()
-        prefs.Priv_Key.Text = "abcd1234"
-        prefs.PKF_Location.Focus()
+        Dim prefs As Set_Preference = Preferences("abcd1234")
         prefs.Email_PubKey.PerformClick()
         Dim mail As String = File.ReadAllText(Directory.GetFiles(outbox).Single())
         Assert.Contains("Subject: My new Public Key", mail)
         Assert.Contains("[ " & PublicKey("abcd1234") & " ]", mail)
+        Assert.Matches("\[ [0-9A-F]{4}(-[0-9A-F]{4}){3} \]", mail)
         prefs.Close()
     End Sub
 
