@@ -26,7 +26,8 @@ Public Class Set_Preference
             Exit Sub
         End If
         If Me.Remember_Cipher.Checked = True Then
-            My.Settings.C_key = Form1.encrypt_string(Me.Priv_Key.Text, Me.Text)
+            ' This window opens with an empty Private Key: an empty box keeps the remembered key
+            If Me.Priv_Key.Text <> "" Then My.Settings.C_key = Form1.encrypt_string(Me.Priv_Key.Text, Me.Text)
         Else
             My.Settings.C_key = "None"
         End If

@@ -5,7 +5,8 @@ Public NotInheritable Class SplashScreen1
     ''' </summary>
     Public proc_name As String
     Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Pwd_Entry.Focus()
+        ' Focus fails while the form is not yet visible; Select makes the entry the active control
+        Pwd_Entry.Select()
 
     End Sub
 

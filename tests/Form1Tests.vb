@@ -58,10 +58,15 @@ Public Class Form1Tests
         main.Close()
     End Sub
 
-    <Fact> Sub Preferences_show_whether_the_private_key_is_remembered()
+    <Fact> Sub Preferences_show_and_keep_the_remembered_private_key()
         Settings.Access_key = "None"
         Settings.C_key = Form1.encrypt_string("abcd1234", Title)
-        Assert.True(New Set_Preference().Remember_Cipher.Checked)
+        Dim prefs As New Set_Preference
+        Assert.True(prefs.Remember_Cipher.Checked)
+        ' OK with the Private Key box left empty keeps the remembered key
+        prefs.Show()
+        prefs.OK.PerformClick()
+        Assert.Equal("abcd1234", Form1.Decrypt_string(Settings.C_key, Title))
         Settings.Access_key = Form1.encrypt_string("open sesame", Title)
         Settings.C_key = "None"
         Assert.False(New Set_Preference().Remember_Cipher.Checked)
