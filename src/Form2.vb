@@ -2,7 +2,6 @@ Public Class Form2
     Public Sub New()
         Dim i As Integer = 0
         Dim FreeF As Integer = 0
-        Dim rcds_read As Integer = 0
         Dim key As String = ""
         Dim pubkey As String = ""
         ' This call is required by the Windows Form Designer.
@@ -34,7 +33,6 @@ Public Class Form2
     Private Sub Ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ok.Click
         ' save recipient E-Mails and Public Keys 
         Dim FreeF As Integer = 0
-        Dim key As String = ""
         Dim i As Integer = 0
         WasCancelled.Checked = False
         E_Pubkey.Text = Trim(E_Pubkey.Text)

@@ -22,7 +22,7 @@ Public Class Set_Preference
         Dim errormsg As String = ""
         If Me.PKF_Location.Text = "" Then errormsg = errormsg & vbNewLine & "Please Select a Public Key File location"
         If errormsg <> "" Then
-            Dim temp As Integer = MsgBox(errormsg, MsgBoxStyle.Critical, Me.Text & " - Errors")
+            MsgBox(errormsg, MsgBoxStyle.Critical, Me.Text & " - Errors")
             Exit Sub
         End If
         If Me.Remember_Cipher.Checked = True Then
@@ -42,7 +42,7 @@ Public Class Set_Preference
             End If
             errormsg = InputBox("You have elected to Require a Password. Please Select/Confirm Password Now", Me.Text, errormsg)
             If errormsg = "" Then
-                Dim k As Integer = MsgBox("Please Select Password or Check 'No Password for Access to Encryption Functions", MsgBoxStyle.Critical, Me.Text)
+                MsgBox("Please Select Password or Check 'No Password for Access to Encryption Functions", MsgBoxStyle.Critical, Me.Text)
                 Exit Sub
             End If
             My.Settings.Access_key = Form1.encrypt_string(errormsg, Me.Text)
@@ -65,7 +65,7 @@ Public Class Set_Preference
         Me.Priv_Key.Text = Trim(Me.Priv_Key.Text)
         If Len(Me.Priv_Key.Text) = 0 Then Exit Sub
         If Len(Me.Priv_Key.Text) > 16 Or Len(Me.Priv_Key.Text) < 4 Then
-            Dim ret As Integer = MsgBox("You selected a Private Key that is " + Format(Len(Me.Priv_Key.Text), "#") + " characters long" + Chr(13) + Chr(10) + "Private Key must be between 4 and 16 characters!")
+            MsgBox("You selected a Private Key that is " + Format(Len(Me.Priv_Key.Text), "#") + " characters long" + Chr(13) + Chr(10) + "Private Key must be between 4 and 16 characters!")
             Me.Priv_Key.Focus()
             Exit Sub
         End If
@@ -76,7 +76,6 @@ Public Class Set_Preference
     End Sub
 
     Private Sub Browse_PubFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Browse_Pubfile.Click
-        Dim fileName As String = ""
         Dim opd As OpenFileDialog = New OpenFileDialog()
         ' search for files by file extension
         opd.CheckFileExists = False
@@ -88,13 +87,11 @@ Public Class Set_Preference
         'only get a single file
         opd.Multiselect = False
         If opd.ShowDialog() = DialogResult.OK Then
-            fileName = opd.FileName
-            Me.PKF_Location.Text = fileName
+            Me.PKF_Location.Text = opd.FileName
         End If
     End Sub
 
     Private Sub Browse_FileTool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Browse_FileTool.Click
-        Dim fileName As String = ""
         Dim opd As OpenFileDialog = New OpenFileDialog()
         ' search for files by file extension
         opd.CheckFileExists = True
@@ -106,8 +103,7 @@ Public Class Set_Preference
         'only get a single file
         opd.Multiselect = False
         If opd.ShowDialog() = DialogResult.OK Then
-            fileName = opd.FileName
-            Me.FileTool_Location.Text = fileName
+            Me.FileTool_Location.Text = opd.FileName
         End If
     End Sub
 

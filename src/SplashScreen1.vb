@@ -38,17 +38,13 @@ Public NotInheritable Class SplashScreen1
   
 
     Public Function call_back_encrypt(ByRef text_value As String, ByRef key_value As String) As String
-        Dim encrypt_val As String
-        encrypt_val = Form1.encrypt_string(text_value, key_value)
-        Return encrypt_val
+        Return Form1.encrypt_string(text_value, key_value)
 
     End Function
 
 
     Public Function call_back_decrypt(ByRef text_value As String, ByRef key_value As String) As String
-        Dim decrypt_val As String
-        decrypt_val = Form1.Decrypt_string(text_value, key_value)
-        Return decrypt_val
+        Return Form1.Decrypt_string(text_value, key_value)
     End Function
 
 End Class
