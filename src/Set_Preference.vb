@@ -65,7 +65,7 @@ Public Class Set_Preference
         Me.Priv_Key.Text = Trim(Me.Priv_Key.Text)
         If Len(Me.Priv_Key.Text) = 0 Then Exit Sub
         If Len(Me.Priv_Key.Text) > 16 Or Len(Me.Priv_Key.Text) < 4 Then
-            MsgBox("You selected a Private Key that is " + Format(Len(Me.Priv_Key.Text), "#") + " characters long" + Chr(13) + Chr(10) + "Private Key must be between 4 and 16 characters!")
+            MsgBox("You selected a Private Key that is " + Format(Len(Me.Priv_Key.Text), "#") + " characters long" + vbCrLf + "Private Key must be between 4 and 16 characters!")
             Me.Priv_Key.Focus()
             Exit Sub
         End If
